@@ -1,0 +1,4 @@
+Partial Class frmLookInFields
+    Inherits System.Windows.Forms.Form
+
+End Class
