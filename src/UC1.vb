@@ -819,7 +819,7 @@ ErrHandler:
 
 	End Sub
 
-	Private Sub frameProgress_MouseMove(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
+	Private Sub frameProgress_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles FrameProgress.MouseMove
 
         HandleMouseMove(Me.FrameProgress.Name)
 
@@ -1852,6 +1852,17 @@ ErrHandler:
             If expressionAfter <> expressionBefore Then
                 UndoSave(folderStoreId, folderEntryId, olTaskItem.EntryID, "StartDate", expressionBefore)
                 olTaskItem.StartDate = expressionAfter
+                SearchAndReplaceTasks = True
+            End If
+        End If
+
+        lineNumber = 675
+        If m_lookInTaskSubject <> 0 Then
+            expressionBefore = olTaskItem.Subject
+            expressionAfter = ReplaceRegularExpressionMatch(expressionBefore, searchFor, replaceWith, caseSensitive)
+            If expressionAfter <> expressionBefore Then
+                UndoSave(folderStoreId, folderEntryId, olTaskItem.EntryID, "Subject", expressionBefore)
+                olTaskItem.Subject = expressionAfter
                 SearchAndReplaceTasks = True
             End If
         End If

@@ -100,6 +100,7 @@ Partial Friend Class frmLookInFields
         SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle, "GlobalSearchReplace", "EmailDisplayAs", CStr(chkEmailDisplayAs.CheckState))
         SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle, "GlobalSearchReplace", "Email2DisplayAs", CStr(chkEmail2DisplayAs.CheckState))
         SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle, "GlobalSearchReplace", "Email3DisplayAs", CStr(chkEmail3DisplayAs.CheckState))
+        SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle, "GlobalSearchReplace", "FileAs", CStr(chkFileAs.CheckState))
         SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle, "GlobalSearchReplace", "FirstName", CStr(chkFirstName.CheckState))
         SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle, "GlobalSearchReplace", "HomeStreetAddress", CStr(chkHomeStreetAddress.CheckState))
         SaveSetting(ElnetoShared.CYSUtil.YSUtil_GetAppTitle, "GlobalSearchReplace", "HomeCity", CStr(chkHomeCity.CheckState))

@@ -7,7 +7,7 @@ Partial Friend Class frmLookInFields
 	''' "GlobalSearchReplace" section, so each control starts as the user left it. A key that was
 	''' never saved falls back to the default given in its call.
 	''' </summary>
-	Private Sub frmLookInFields_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub frmLookInFields_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Call YSUtil_SetTheme(Me)
 
         ' Contact fields default to 1 (Checked), so a first run searches every contact field.
@@ -41,6 +41,7 @@ Partial Friend Class frmLookInFields
         chkEmailDisplayAs.CheckState = CShort(GetSetting(YSUtil_GetAppTitle(), "GlobalSearchReplace", "EmailDisplayAs", 1))
         chkEmail2DisplayAs.CheckState = CShort(GetSetting(YSUtil_GetAppTitle(), "GlobalSearchReplace", "Email2DisplayAs", 1))
         chkEmail3DisplayAs.CheckState = CShort(GetSetting(YSUtil_GetAppTitle(), "GlobalSearchReplace", "Email3DisplayAs", 1))
+        chkFileAs.CheckState = CShort(GetSetting(YSUtil_GetAppTitle(), "GlobalSearchReplace", "FileAs", 1))
         chkFirstName.CheckState = CShort(GetSetting(YSUtil_GetAppTitle(), "GlobalSearchReplace", "FirstName", 1))
         chkHomeStreetAddress.CheckState = CShort(GetSetting(YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeStreetAddress", 1))
         chkHomeCity.CheckState = CShort(GetSetting(YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeCity", 1))

@@ -145,6 +145,10 @@ Partial Friend Class frmLookInFields
 		SetDirty()
 	End Sub
 	
+	Private Sub chkFileAs_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkFileAs.CheckStateChanged
+		SetDirty()
+	End Sub
+	
 	Private Sub chkHomeCity_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkHomeCity.CheckStateChanged
 		SetDirty()
 	End Sub
