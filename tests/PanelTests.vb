@@ -9,7 +9,7 @@ Public Class PanelTests
         Save("SearchFor", "Acme")
         Save("ReplaceWith", "Zenith")
         Save("CaseSensitive", "1")
-        SaveFolders("Contacts|CONTACTS1|STORE1", "Work|WORK1|STORE1")
+        SaveFolders("Contacts|CONTACTS1|STORE1", "NoEntryId||STORE1", "Work|WORK1|STORE1")
 
         Open()
 
@@ -126,8 +126,6 @@ Public Class PanelTests
                      {StoreField("C1", "CompanyName"), StoreField("C2", "CompanyName"), StoreField("A1", "Subject"), StoreField("T1", "Subject")})
         Assert.Equal("Ann", StoreField("C1", "FirstName"))
         Assert.Equal("Updated 4 items in 2 folders", Find(Of Label)("lblFolderName").Text)
-        Assert.Contains("UndoSave: FolderStoreId: STORE1" & vbLf, IO.File.ReadAllText(LogPath).Replace(vbCr, ""))
-        Assert.Contains("UndoSave: FolderEntryId: CONTACTS1" & vbLf & "", IO.File.ReadAllText(LogPath).Replace(vbCr, ""))
         Dim undo As String = String.Join(vbLf, IO.File.ReadAllLines(LogPath).Select(Function(l) l.Substring(l.IndexOf(" "c) + 1)))
         Assert.Contains("UndoSave: FolderStoreId: STORE1" & vbLf & "UndoSave: FolderEntryId: CONTACTS1" & vbLf &
                         "UndoSave: ItemEntryId: C1" & vbLf & "UndoSave: FieldName: CompanyName" & vbLf & "UndoSave: FieldValue: Acme Widgets", undo)
