@@ -56,13 +56,7 @@ Namespace Global.ElnetoShared
         Public Shared Sub YSUtil_SetTheme(ByVal control As Control)
 
             control.BackColor = Color.FromArgb(234, 241, 250)
-            For Each child As Control In control.Controls
-                If TypeOf child Is GroupBox OrElse TypeOf child Is TabPage Then
-                    YSUtil_SetTheme(child)
-                Else
-                    YSUtil_SetThemeInside(child)
-                End If
-            Next
+            YSUtil_SetThemeInside(control)
 
         End Sub
 
@@ -70,10 +64,9 @@ Namespace Global.ElnetoShared
 
             For Each child As Control In parent.Controls
                 If TypeOf child Is GroupBox OrElse TypeOf child Is TabPage Then
-                    YSUtil_SetTheme(child)
-                Else
-                    YSUtil_SetThemeInside(child)
+                    child.BackColor = Color.FromArgb(234, 241, 250)
                 End If
+                YSUtil_SetThemeInside(child)
             Next
 
         End Sub
