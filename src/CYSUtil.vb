@@ -6,6 +6,8 @@ Namespace Global.ElnetoShared
     ''' </summary>
     Public Class CYSUtil
 
+        Private Shared ReadOnly ThemeBackColor As Color = Color.FromArgb(234, 241, 250)
+
         ''' <summary>
         ''' The running program's title, the application name of all settings.
         ''' </summary>
@@ -28,8 +30,9 @@ Namespace Global.ElnetoShared
             strings = New Dictionary(Of String, String)
             If IO.File.Exists(fileSpec) Then
                 For Each line As String In IO.File.ReadAllLines(fileSpec)
-                    If line.Contains("=") Then
-                        strings(line.Substring(0, line.IndexOf("="c))) = line.Substring(line.IndexOf("="c) + 1)
+                    Dim parts() As String = line.Split({"="c}, 2)
+                    If parts.Length = 2 Then
+                        strings(parts(0)) = parts(1)
                     End If
                 Next
             End If
@@ -55,7 +58,7 @@ Namespace Global.ElnetoShared
         ''' </summary>
         Public Shared Sub YSUtil_SetTheme(ByVal control As Control)
 
-            control.BackColor = Color.FromArgb(234, 241, 250)
+            control.BackColor = ThemeBackColor
             YSUtil_SetThemeInside(control)
 
         End Sub
@@ -64,7 +67,7 @@ Namespace Global.ElnetoShared
 
             For Each child As Control In parent.Controls
                 If TypeOf child Is GroupBox OrElse TypeOf child Is TabPage Then
-                    child.BackColor = Color.FromArgb(234, 241, 250)
+                    child.BackColor = ThemeBackColor
                 End If
                 YSUtil_SetThemeInside(child)
             Next

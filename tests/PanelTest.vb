@@ -112,7 +112,7 @@ Public MustInherit Class PanelTest
             End Sub
         timer.Start()
         action()
-        timer.Stop()
+        timer.Dispose()
     End Sub
 
     Protected Shared Sub Yes(ByVal dialog As Form)
