@@ -341,6 +341,8 @@ ErrFailed:
         ' flag, which also means the text boxes match what was saved.
         If m_isDirty Then
             MsgBox("You must click Apply to save your settings, then you can click Replace.", , "Global Search And Replace")
+        ElseIf txtSearchFor.Text = "" Then
+            MsgBox("Error occurred.  Reason: No pattern specified.", , "Global Search And Replace")
         Else
             ans = MsgBox("Are you SURE you want to replace all occurrences of '" & txtSearchFor.Text & "' with '" & txtReplaceWith.Text & "'", MsgBoxStyle.YesNo, "Global Search And Replace")
             If ans = MsgBoxResult.Yes Then
@@ -1002,8 +1004,8 @@ ErrHandler:
                 End If
                 patternMatcher = Nothing
             Else
-                ' With an empty search text, this message box appears once for every selected
-                ' field of every item, and each of those fields is left as it was.
+                ' Replace refuses an empty search text before it gets here; an empty pattern would
+                ' show this message box once for every selected field of every item.
                 CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: No pattern specified.", MsgBoxResult.Ok, _
                                       "GlobalSearchReplace.FindRegularExpressionMatch")
             End If

@@ -73,6 +73,7 @@ Public Class PanelTests
                Sub(dialog)
                    Click(dialog, "cmdContactClearAllFields")
                    Click(dialog, "cmdCancel")
+                   Assert.Equal(DialogResult.Cancel, dialog.DialogResult)
                End Sub)
 
         Assert.Equal("1", Setting("FirstName"))

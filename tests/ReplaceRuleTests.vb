@@ -77,7 +77,7 @@ Public Class ReplaceRuleTests
     End Sub
 
     <Fact>
-    Public Sub UnsavedEdits_RefuseReplace()
+    Public Sub UnsavedEditsOrNoSearchText_RefuseReplace()
         Dim before As String = IO.File.ReadAllText(StorePath)
         Save("CompanyName", "1")
         SaveFolders("Contacts|CONTACTS1|STORE1")
@@ -87,6 +87,12 @@ Public Class ReplaceRuleTests
         Answer(Sub() Click(Form, "cmdReplace"))
 
         Assert.Single(Dialogs)
+        Find(Of TextBox)("txtSearchFor").Text = ""
+        Form.Apply.PerformClick()
+
+        Answer(Sub() Click(Form, "cmdReplace"), AddressOf Yes)
+
+        Assert.Equal(2, Dialogs.Count)
         Assert.Equal(before, IO.File.ReadAllText(StorePath))
         Assert.Equal("", Label)
     End Sub
