@@ -1,7 +1,6 @@
 Imports ElnetoShared.CYSUtil
 Partial Friend Class frmLookInFields
 	Inherits System.Windows.Forms.Form
-#Region "Windows Form Designer generated code "
 	''' <summary>
 	''' Restores the dialog's last saved choices from the user's VB settings store under the
 	''' "GlobalSearchReplace" section, so each control starts as the user left it. A key that was
@@ -102,5 +101,4 @@ Partial Friend Class frmLookInFields
         ' Always opens on the first tab, whichever tab was last selected.
         C1DockingTab1.SelectedIndex = 0
     End Sub
-#End Region
 End Class

@@ -1,4 +1,0 @@
-Partial Class frmLookInFields
-    Inherits System.Windows.Forms.Form
-
-End Class
