@@ -1,4 +1,4 @@
-Module Globals_Renamed
+Module Globals
     Public Const m_section As String = "GlobalSearchReplace"
     Public Const m_friendlyName As String = "Global Search And Replace"
 
