@@ -891,7 +891,7 @@ ErrHandler:
         m_lookInTitle = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Title", CStr(0)))
         m_lookInTTYPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TTYPhone", CStr(0)))
         m_lookInWebPageAddress = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "WebPageAddress", CStr(0)))
-        m_lookInSpecialInstructions = GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "SpecialInstructions", "None")
+        m_lookInSpecialInstructions = GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "SpecialInstructions", m_lookInPhoneNone)
 
         m_lookInAppointmentSubject = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentSubject", CStr(0)))
         m_lookInAppointmentLocation = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentLocation", CStr(0)))
@@ -1054,7 +1054,7 @@ ErrHandler:
         ' "555" elsewhere is left alone. A search text that already has "(" only has its
         ' parentheses escaped. A replacement that already has "(" is used as it is. Other regex
         ' characters in the search text are not escaped.
-        If m_lookInSpecialInstructions = "Only look in city/area codes" Then
+        If m_lookInSpecialInstructions = m_lookInPhoneAreaCodes Then
             If searchFor.Contains("(") Then
                 searchFor = searchFor.Replace("(", "\(")
                 searchFor = searchFor.Replace(")", "\)")

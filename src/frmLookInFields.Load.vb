@@ -72,11 +72,11 @@ Partial Friend Class frmLookInFields
         ' Clearing first keeps the two entries from being added twice if this handler runs more
         ' than once on the same form.
         cboSpecialInstructions.Items.Clear()
-        cboSpecialInstructions.Items.Add("None")
-        cboSpecialInstructions.Items.Add("Only look in city/area codes")
+        cboSpecialInstructions.Items.Add(m_lookInPhoneNone)
+        cboSpecialInstructions.Items.Add(m_lookInPhoneAreaCodes)
         ' The list is filled before Text is set so the saved text can select its matching entry.
         ' With nothing saved, "None" is selected, which matches the first entry exactly.
-        cboSpecialInstructions.Text = GetSetting(YSUtil_GetAppTitle(), "GlobalSearchReplace", "SpecialInstructions", "None")
+        cboSpecialInstructions.Text = GetSetting(YSUtil_GetAppTitle(), "GlobalSearchReplace", "SpecialInstructions", m_lookInPhoneNone)
 
         ' Appointment fields default to 0 (Unchecked), unlike contact fields, so a first run
         ' leaves appointments out of the search until the user opts in.
