@@ -200,10 +200,6 @@ ErrHandler:
 
         Dim clbExMAPI As CExtendedMAPIProperties
         Dim outlookApp As Microsoft.Office.Interop.Outlook.Application
-        Dim folderEntryId As String
-        Dim folderStoreId As String
-        Dim folderName As String
-        Dim folder As CFolder
 
         clbExMAPI = New CExtendedMAPIProperties
 
@@ -212,24 +208,13 @@ ErrHandler:
         ' Help text id 17 from the language strings goes to the picker. Nothing changes when the
         ' picker returns False.
         If (clbExMAPI.PickOutlookFolders(outlookApp, True, m_searchFolderList, _
-                                          CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(17)), "")) Then
+                                          CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "17"), "")) Then
             'Walk through and pick up each folder
 
             lstFolderList.ClearItems()
 
             For Each kvp As KeyValuePair(Of String, CFolder) In m_searchFolderList
-                folderEntryId = kvp.Value.EntryId
-                folderStoreId = kvp.Value.StoreId
-                folderName = kvp.Value.Name
-
-                lstFolderList.AddItem(folderName)
-                folder = New CFolder()
-
-                folder.Name = folderName
-                folder.EntryId = folderEntryId
-                folder.StoreId = folderStoreId
-
-                folder = Nothing
+                lstFolderList.AddItem(kvp.Value.Name)
             Next
 
             ' Only the display and m_searchFolderList change here; settings are written by Apply.
@@ -251,10 +236,6 @@ ErrFailed:
 
         Dim clbExMAPI As CExtendedMAPIProperties
         Dim olApp As Microsoft.Office.Interop.Outlook.Application
-        Dim folderEntryId As String
-        Dim folderStoreId As String
-        Dim folderName As String
-        Dim folder As CFolder
 
         clbExMAPI = New CExtendedMAPIProperties
 
@@ -263,24 +244,13 @@ ErrFailed:
         ' Help text id 17 is shared with the multi-folder picker. Nothing changes when the picker
         ' returns False.
         If (clbExMAPI.PickOutlookFolders(olApp, False, m_searchFolderList, _
-                                          CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(17)), "")) Then
+                                          CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "17"), "")) Then
             'Walk through and pick up each folder
 
             lstFolderList.ClearItems()
 
             For Each kvp As KeyValuePair(Of String, CFolder) In m_searchFolderList
-                folderEntryId = kvp.Value.EntryId
-                folderStoreId = kvp.Value.StoreId
-                folderName = kvp.Value.Name
-
-                lstFolderList.AddItem(folderName)
-                folder = New CFolder()
-
-                folder.Name = folderName
-                folder.EntryId = folderEntryId
-                folder.StoreId = folderStoreId
-
-                folder = Nothing
+                lstFolderList.AddItem(kvp.Value.Name)
             Next
 
             SetDirty()
@@ -536,12 +506,9 @@ ErrFailed:
 	''' </summary>
 	Private Sub UserControl_Show() Handles MyBase.Load
 
-        Dim sTh As Object
-
         m_initializing = True
 
-        sTh = Me
-        CYSUtil.YSUtil_SetTheme(sTh)
+        CYSUtil.YSUtil_SetTheme(Me)
 
         CYSUtil.YSUtil_LoadLanguageStrings(m_langStrings, "GlobalSearchReplace")
         LoadHelpText()
@@ -618,7 +585,7 @@ ErrFailed:
             Next
         Else
             ' With no list, FolderCount 0 makes readers ignore any old slots.
-            SaveSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "FolderCount", CStr(0))
+            SaveSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "FolderCount", "0")
         End If
 
 		m_isDirty = False
@@ -647,7 +614,7 @@ ErrFailed:
         txtReplaceWith.Text = GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "ReplaceWith", "")
         ' Stored as the CheckState number. A non-numeric value makes CInt fail, and the handler
         ' ends loading here.
-        chkCaseSensitive.CheckState = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "CaseSensitive", CStr(0)))
+        chkCaseSensitive.CheckState = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "CaseSensitive", "0"))
 
         aLine = 6
 
@@ -658,7 +625,6 @@ ErrFailed:
         folderCount = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "FolderCount", "0"))
 
         aLine = 10
-        m_searchFolderList = Nothing
         m_searchFolderList = New Dictionary(Of String, CFolder)
 
         lstFolderList.ColumnHeaders = False
@@ -760,19 +726,19 @@ ErrHandler:
 
         m_helpTexts = New Dictionary(Of String, String)
 
-        m_helpTexts.Add(Me.lblSearchFor.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(1)))
-        m_helpTexts.Add(Me.txtSearchFor.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(1)))
-        m_helpTexts.Add(Me.chkCaseSensitive.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(3)))
-        m_helpTexts.Add(Me.lblReplaceWith.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(5)))
-        m_helpTexts.Add(Me.txtReplaceWith.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(5)))
-        m_helpTexts.Add(Me.lblLookIn.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(7)))
-        m_helpTexts.Add(Me.cmdChooseFields.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(7)))
-        m_helpTexts.Add(Me.lstFolderList.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(9)))
-        m_helpTexts.Add(Me.cmdChooseFolder.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(9)))
-        m_helpTexts.Add(Me.cmdChooseMultiFolder.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(9)))
-        m_helpTexts.Add(Me.cmdReplace.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(11)))
-        m_helpTexts.Add(Me.FrameProgress.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(13)))
-        m_helpTexts.Add(Me.lblFolderName.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, CStr(15)))
+        m_helpTexts.Add(Me.lblSearchFor.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "1"))
+        m_helpTexts.Add(Me.txtSearchFor.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "1"))
+        m_helpTexts.Add(Me.chkCaseSensitive.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "3"))
+        m_helpTexts.Add(Me.lblReplaceWith.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "5"))
+        m_helpTexts.Add(Me.txtReplaceWith.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "5"))
+        m_helpTexts.Add(Me.lblLookIn.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "7"))
+        m_helpTexts.Add(Me.cmdChooseFields.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "7"))
+        m_helpTexts.Add(Me.lstFolderList.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "9"))
+        m_helpTexts.Add(Me.cmdChooseFolder.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "9"))
+        m_helpTexts.Add(Me.cmdChooseMultiFolder.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "9"))
+        m_helpTexts.Add(Me.cmdReplace.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "11"))
+        m_helpTexts.Add(Me.FrameProgress.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "13"))
+        m_helpTexts.Add(Me.lblFolderName.Name, CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "15"))
 
     End Sub
 
@@ -839,75 +805,75 @@ ErrHandler:
     ''' </summary>
     Private Sub LoadLookInFields()
 
-        m_lookInAccountName = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AccountName", CStr(0)))
-        m_lookInAssistantsPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AssistantsPhone", CStr(0)))
-        m_lookInBusinessStreetAddress = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessStreetAddress", CStr(0)))
-        m_lookInBusinessCity = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessCity", CStr(0)))
-        m_lookInBusinessState = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessState", CStr(0)))
-        m_lookInBusinessZip = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessZip", CStr(0)))
-        m_lookInBusinessCountry = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessAddressCountry", CStr(0)))
-        m_lookInBody = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Body", CStr(0)))
-        m_lookInBusinessPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessPhone", CStr(0)))
-        m_lookInBusinessPhone2 = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessPhone2", CStr(0)))
-        m_lookInBusinessFax = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessFax", CStr(0)))
-        m_lookInBusinessHomePage = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessHomePage", CStr(0)))
-        m_lookInCallbackPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "CallbackPhone", CStr(0)))
-        m_lookInCarPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "CarPhone", CStr(0)))
-        m_lookInCompanyMainPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "CompanyMainPhone", CStr(0)))
-        m_lookInCompanyName = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "CompanyName", CStr(0)))
-        m_lookInDepartment = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Department", CStr(0)))
-        m_lookInEmailAddress = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "EmailAddress", CStr(0)))
-        m_lookInEmail2Address = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Email2Address", CStr(0)))
-        m_lookInEmail3Address = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Email3Address", CStr(0)))
-        m_lookInEmailDisplayAs = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "EmailDisplayAs", CStr(0)))
-        m_lookInEmail2DisplayAs = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Email2DisplayAs", CStr(0)))
-        m_lookInEmail3DisplayAs = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Email3DisplayAs", CStr(0)))
-        m_lookInFileAs = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "FileAs", CStr(0)))
-        m_lookInFirstName = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "FirstName", CStr(0)))
-        m_lookInHomeStreetAddress = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeStreetAddress", CStr(0)))
-        m_lookInHomeCity = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeCity", CStr(0)))
-        m_lookInHomeState = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeState", CStr(0)))
-        m_lookInHomeZip = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeZip", CStr(0)))
-        m_lookInHomeCountry = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeAddressCountry", CStr(0)))
-        m_lookInHomePhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomePhone", CStr(0)))
-        m_lookInHomePhone2 = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomePhone2", CStr(0)))
-        m_lookInHomeFax = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeFax", CStr(0)))
-        m_lookInJobTitle = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "JobTitle", CStr(0)))
-        m_lookInLastName = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "LastName", CStr(0)))
-        m_lookInMiddleName = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "MiddleName", CStr(0)))
-        m_lookInMobilePhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "MobilePhone", CStr(0)))
-        m_lookInOfficeLocation = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OfficeLocation", CStr(0)))
-        m_lookInOtherStreetAddress = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherStreetAddress", CStr(0)))
-        m_lookInOtherCity = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherCity", CStr(0)))
-        m_lookInOtherState = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherState", CStr(0)))
-        m_lookInOtherZip = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherZip", CStr(0)))
-        m_lookInOtherCountry = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherAddressCountry", CStr(0)))
-        m_lookInOtherPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherPhone", CStr(0)))
-        m_lookInOtherFax = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherFax", CStr(0)))
-        m_lookInPager = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Pager", CStr(0)))
-        m_lookInPrimaryPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "PrimaryPhone", CStr(0)))
-        m_lookInRadioPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "RadioPhone", CStr(0)))
-        m_lookInSubject = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Subject", CStr(0)))
-        m_lookInTitle = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Title", CStr(0)))
-        m_lookInTTYPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TTYPhone", CStr(0)))
-        m_lookInWebPageAddress = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "WebPageAddress", CStr(0)))
+        m_lookInAccountName = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AccountName", "0"))
+        m_lookInAssistantsPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AssistantsPhone", "0"))
+        m_lookInBusinessStreetAddress = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessStreetAddress", "0"))
+        m_lookInBusinessCity = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessCity", "0"))
+        m_lookInBusinessState = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessState", "0"))
+        m_lookInBusinessZip = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessZip", "0"))
+        m_lookInBusinessCountry = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessAddressCountry", "0"))
+        m_lookInBody = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Body", "0"))
+        m_lookInBusinessPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessPhone", "0"))
+        m_lookInBusinessPhone2 = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessPhone2", "0"))
+        m_lookInBusinessFax = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessFax", "0"))
+        m_lookInBusinessHomePage = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "BusinessHomePage", "0"))
+        m_lookInCallbackPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "CallbackPhone", "0"))
+        m_lookInCarPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "CarPhone", "0"))
+        m_lookInCompanyMainPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "CompanyMainPhone", "0"))
+        m_lookInCompanyName = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "CompanyName", "0"))
+        m_lookInDepartment = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Department", "0"))
+        m_lookInEmailAddress = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "EmailAddress", "0"))
+        m_lookInEmail2Address = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Email2Address", "0"))
+        m_lookInEmail3Address = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Email3Address", "0"))
+        m_lookInEmailDisplayAs = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "EmailDisplayAs", "0"))
+        m_lookInEmail2DisplayAs = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Email2DisplayAs", "0"))
+        m_lookInEmail3DisplayAs = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Email3DisplayAs", "0"))
+        m_lookInFileAs = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "FileAs", "0"))
+        m_lookInFirstName = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "FirstName", "0"))
+        m_lookInHomeStreetAddress = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeStreetAddress", "0"))
+        m_lookInHomeCity = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeCity", "0"))
+        m_lookInHomeState = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeState", "0"))
+        m_lookInHomeZip = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeZip", "0"))
+        m_lookInHomeCountry = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeAddressCountry", "0"))
+        m_lookInHomePhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomePhone", "0"))
+        m_lookInHomePhone2 = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomePhone2", "0"))
+        m_lookInHomeFax = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "HomeFax", "0"))
+        m_lookInJobTitle = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "JobTitle", "0"))
+        m_lookInLastName = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "LastName", "0"))
+        m_lookInMiddleName = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "MiddleName", "0"))
+        m_lookInMobilePhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "MobilePhone", "0"))
+        m_lookInOfficeLocation = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OfficeLocation", "0"))
+        m_lookInOtherStreetAddress = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherStreetAddress", "0"))
+        m_lookInOtherCity = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherCity", "0"))
+        m_lookInOtherState = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherState", "0"))
+        m_lookInOtherZip = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherZip", "0"))
+        m_lookInOtherCountry = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherAddressCountry", "0"))
+        m_lookInOtherPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherPhone", "0"))
+        m_lookInOtherFax = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "OtherFax", "0"))
+        m_lookInPager = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Pager", "0"))
+        m_lookInPrimaryPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "PrimaryPhone", "0"))
+        m_lookInRadioPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "RadioPhone", "0"))
+        m_lookInSubject = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Subject", "0"))
+        m_lookInTitle = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "Title", "0"))
+        m_lookInTTYPhone = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TTYPhone", "0"))
+        m_lookInWebPageAddress = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "WebPageAddress", "0"))
         m_lookInSpecialInstructions = GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "SpecialInstructions", m_lookInPhoneNone)
 
-        m_lookInAppointmentSubject = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentSubject", CStr(0)))
-        m_lookInAppointmentLocation = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentLocation", CStr(0)))
-        m_lookInAppointmentStart = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentStart", CStr(0)))
-        m_lookInAppointmentEnd = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentEnd", CStr(0)))
-        m_lookInAppointmentBody = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentBody", CStr(0)))
-        m_lookInTaskActualWork = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskActualWork", CStr(0)))
-        m_lookInTaskBody = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskBody", CStr(0)))
-        m_lookInTaskBillingInformation = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskBillingInformation", CStr(0)))
-        m_lookInTaskCompanies = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskCompanies", CStr(0)))
-        m_lookInTaskDateCompleted = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskDateCompleted", CStr(0)))
-        m_lookInTaskDueDate = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskDueDate", CStr(0)))
-        m_lookInTaskMileage = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskMileage", CStr(0)))
-        m_lookInTaskStartDate = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskStartDate", CStr(0)))
-        m_lookInTaskSubject = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskSubject", CStr(0)))
-        m_lookInTaskTotalWork = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskTotalWork", CStr(0)))
+        m_lookInAppointmentSubject = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentSubject", "0"))
+        m_lookInAppointmentLocation = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentLocation", "0"))
+        m_lookInAppointmentStart = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentStart", "0"))
+        m_lookInAppointmentEnd = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentEnd", "0"))
+        m_lookInAppointmentBody = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "AppointmentBody", "0"))
+        m_lookInTaskActualWork = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskActualWork", "0"))
+        m_lookInTaskBody = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskBody", "0"))
+        m_lookInTaskBillingInformation = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskBillingInformation", "0"))
+        m_lookInTaskCompanies = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskCompanies", "0"))
+        m_lookInTaskDateCompleted = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskDateCompleted", "0"))
+        m_lookInTaskDueDate = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskDueDate", "0"))
+        m_lookInTaskMileage = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskMileage", "0"))
+        m_lookInTaskStartDate = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskStartDate", "0"))
+        m_lookInTaskSubject = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskSubject", "0"))
+        m_lookInTaskTotalWork = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "TaskTotalWork", "0"))
 
     End Sub
 
