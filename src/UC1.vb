@@ -198,16 +198,16 @@ ErrHandler:
 
         On Error GoTo ErrFailed
 
-        Dim clbExMAPI As CExtendedMAPIProperties
+        Dim folderPicker As CExtendedMAPIProperties
         Dim outlookApp As Microsoft.Office.Interop.Outlook.Application
 
-        clbExMAPI = New CExtendedMAPIProperties
+        folderPicker = New CExtendedMAPIProperties
 
         outlookApp = m_host.OutlookApplication
 
         ' Help text id 17 from the language strings goes to the picker. Nothing changes when the
         ' picker returns False.
-        If (clbExMAPI.PickOutlookFolders(outlookApp, True, m_searchFolderList, _
+        If (folderPicker.PickOutlookFolders(outlookApp, True, m_searchFolderList, _
                                           CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "17"), "")) Then
             'Walk through and pick up each folder
 
@@ -234,16 +234,16 @@ ErrFailed:
 
         On Error GoTo ErrFailed
 
-        Dim clbExMAPI As CExtendedMAPIProperties
+        Dim folderPicker As CExtendedMAPIProperties
         Dim olApp As Microsoft.Office.Interop.Outlook.Application
 
-        clbExMAPI = New CExtendedMAPIProperties
+        folderPicker = New CExtendedMAPIProperties
 
         olApp = m_host.OutlookApplication
 
         ' Help text id 17 is shared with the multi-folder picker. Nothing changes when the picker
         ' returns False.
-        If (clbExMAPI.PickOutlookFolders(olApp, False, m_searchFolderList, _
+        If (folderPicker.PickOutlookFolders(olApp, False, m_searchFolderList, _
                                           CYSUtil.YSUtil_GetHelpForControl(m_langStrings, "17"), "")) Then
             'Walk through and pick up each folder
 
@@ -287,9 +287,9 @@ ErrFailed:
         Dim outlookContact As Microsoft.Office.Interop.Outlook.ContactItem
         Dim safeOutlookContact As Object
         Dim outlookAppointment As Microsoft.Office.Interop.Outlook.AppointmentItem
-        Dim outlookAppointmentItem As Object
+        Dim safeOutlookAppointment As Object
         Dim outlookTask As Microsoft.Office.Interop.Outlook.TaskItem
-        Dim olSafeTaskItem As Object
+        Dim safeOutlookTask As Object
         Dim folderCount As Integer
         Dim folderIndex As Integer
         Dim folderName As String
@@ -299,7 +299,7 @@ ErrFailed:
         Dim itemIndex As Integer
         Dim LastLineNumber As Integer
         Dim itemsInFolder As Integer
-        Dim defaultInboxFolder As Microsoft.Office.Interop.Outlook.MAPIFolder
+        Dim defaultContactsFolder As Microsoft.Office.Interop.Outlook.MAPIFolder
         Dim ans As MsgBoxResult
         Dim rawSearchFor As String
         Dim rawReplaceWith As String
@@ -326,7 +326,7 @@ ErrFailed:
 
                 LastLineNumber = 4
                 outlookNameSpace = olApplication.GetNamespace("MAPI")
-                defaultInboxFolder = outlookNameSpace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderContacts)
+                defaultContactsFolder = outlookNameSpace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderContacts)
 
                 LastLineNumber = 6
                 ' A missing FolderCount reads as 0. The loop then does nothing, and the label
@@ -419,36 +419,36 @@ ErrFailed:
                                     LastLineNumber = 20
                                     outlookAppointment = outlookItem
                                     LastLineNumber = 22
-                                    outlookAppointmentItem = CreateObject("SSOutlook.SSSafeAppointmentItem")
+                                    safeOutlookAppointment = CreateObject("SSOutlook.SSSafeAppointmentItem")
                                     LastLineNumber = 24
-                                    outlookAppointmentItem.Item = outlookAppointment
+                                    safeOutlookAppointment.Item = outlookAppointment
                                     LastLineNumber = 26
-                                    wasItemChanged = SearchAndReplaceAppointments(folderStoreId, folderEntryId, outlookAppointmentItem, rawSearchFor, rawReplaceWith, caseSensitive)
+                                    wasItemChanged = SearchAndReplaceAppointments(folderStoreId, folderEntryId, safeOutlookAppointment, rawSearchFor, rawReplaceWith, caseSensitive)
                                     If wasItemChanged Then
                                         LastLineNumber = 28
-                                        outlookAppointmentItem.Save()
+                                        safeOutlookAppointment.Save()
                                         itemsInFolder = itemsInFolder + 1
                                     End If
 
                                     outlookAppointment = Nothing
-                                    outlookAppointmentItem = Nothing
+                                    safeOutlookAppointment = Nothing
                                 ElseIf CYSUtil.OutlookTypeName(outlookItem) = "TaskItem" Then
                                     LastLineNumber = 20
                                     outlookTask = outlookItem
                                     LastLineNumber = 22
-                                    olSafeTaskItem = CreateObject("SSOutlook.SSSafeTaskItem")
+                                    safeOutlookTask = CreateObject("SSOutlook.SSSafeTaskItem")
                                     LastLineNumber = 24
-                                    olSafeTaskItem.Item = outlookTask
+                                    safeOutlookTask.Item = outlookTask
                                     LastLineNumber = 26
-                                    wasItemChanged = SearchAndReplaceTasks(folderStoreId, folderEntryId, olSafeTaskItem, rawSearchFor, rawReplaceWith, caseSensitive)
+                                    wasItemChanged = SearchAndReplaceTasks(folderStoreId, folderEntryId, safeOutlookTask, rawSearchFor, rawReplaceWith, caseSensitive)
                                     If wasItemChanged Then
                                         LastLineNumber = 28
-                                        olSafeTaskItem.Save()
+                                        safeOutlookTask.Save()
                                         itemsInFolder = itemsInFolder + 1
                                     End If
 
                                     outlookTask = Nothing
-                                    olSafeTaskItem = Nothing
+                                    safeOutlookTask = Nothing
                                 End If
 
                                 outlookItem = Nothing
@@ -606,9 +606,9 @@ ErrFailed:
         Dim folderCount As Integer
         Dim folderIndex As Integer
         Dim folder As CFolder
-		Dim aLine As Integer
+		Dim lastLineNumber As Integer
 		
-		aLine = 4
+		lastLineNumber = 4
 
         txtSearchFor.Text = GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "SearchFor", "")
         txtReplaceWith.Text = GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "ReplaceWith", "")
@@ -616,15 +616,15 @@ ErrFailed:
         ' ends loading here.
         chkCaseSensitive.CheckState = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "CaseSensitive", "0"))
 
-        aLine = 6
+        lastLineNumber = 6
 
         lblFolderName.Text = ""
         ProgressBar1.Enabled = False
 
-        aLine = 8
+        lastLineNumber = 8
         folderCount = CInt(GetSetting(CYSUtil.YSUtil_GetAppTitle(), "GlobalSearchReplace", "FolderCount", "0"))
 
-        aLine = 10
+        lastLineNumber = 10
         m_searchFolderList = New Dictionary(Of String, CFolder)
 
         lstFolderList.ColumnHeaders = False
@@ -659,8 +659,8 @@ ErrFailed:
         Exit Sub
 
 ErrHandler:
-        ' aLine shows the last step reached, and the error ends loading at that point.
-        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description & "  LastLineNumber: " & aLine, , "GlobalSearchReplace.LoadValues")
+        ' lastLineNumber shows the last step reached, and the error ends loading at that point.
+        CYSUtil.YSUtil_MsgBox("Error occurred.  Reason: " & Err.Description & "  LastLineNumber: " & lastLineNumber, , "GlobalSearchReplace.LoadValues")
 
     End Sub
 
